@@ -1,0 +1,74 @@
+Imports System
+Imports System.Management
+
+
+Imports System.Runtime.InteropServices
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class 印刷神算指
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Controls are Nothing until InitializeComponent runs, so any setup that touches them must
+    ''' come after this call.
+    ''' </summary>
+    Sub New()
+
+        ' 此调用是设计器所必需的。
+        InitializeComponent()
+
+        ' 在 InitializeComponent() 调用之后添加任何初始化。
+
+    End Sub
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Try/Finally makes the base Dispose run even if disposing the component container
+        ' throws.
+        Try
+            ' components stays Nothing when the designer added no container-hosted components, so
+            ' the check is required.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' These rates are Double literals stored in String fields, which only compiles with Option
+    ''' Strict Off. The conversion formats with the current culture, so any code that parses them
+    ''' back must use the same culture.
+    ''' </summary>
+    Dim 大度157克 As String = 0.86
+    Dim 大度200克 As String = 1.14
+    Dim 大度300克 As String = 1.82
+    Dim 正度157克 As String = 0.7
+    Dim 正度200克 As String = 0.92
+    Dim 正度300克 As String = 1.48
+    Dim 小全张小157克 As String = 0.52
+    Dim 小全张小200克 As String = 0.66
+    Dim 小全张大157克 As String = 0.59
+    Dim 小全张大200克 As String = 0.75
+    '以上是纸张的定价
+    Dim 击凸 As String = 0.1
+    Dim 烫金烫银 As String = 0.2
+    Dim 过光油 As String = 400
+    Dim 骑马钉 As String = 0.005
+    Dim 光哑胶 As String = 0.1
+    Dim UV油 As String = 0.15
+    Dim 磨砂 As String = 0.1
+    Dim 锁线胶装 As String = 0.06
+    Dim 精装小 As String = 2.3
+    Dim 精装大 As String = 2.5
+    '以上是工序的价格
+    Dim NYZF As String
+    Dim MSSXF As String
+    Dim CPUID As String
+    Dim PASS As String
+
+End Class
