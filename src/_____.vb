@@ -71,4 +71,27 @@ Partial Public Class 印刷神算指
     Dim CPUID As String
     Dim PASS As String
 
+    Private Sub DuQuCPUID()
+        For Each mo As ManagementObject In New ManagementClass("Win32_Processor").GetInstances()
+            CPUID = mo("ProcessorId").ToString()
+        Next
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        DuQuCPUID()
+        txt注册码.Text = CPUID
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If CPUID = "" Then DuQuCPUID()
+        ' Only the hash of the verification code unlocks, so the code itself never passes.
+        PASS = BitConverter.ToString(SHA256.Create().ComputeHash(Encoding.UTF8.GetBytes(CPUID))).Replace("-", "")
+        If txt注册码.Text = PASS Then
+            btn计算.Visible = True
+            btn自定义版费纸费.Visible = True
+        Else
+            MessageBox.Show("注册码错误")
+        End If
+    End Sub
+
 End Class
