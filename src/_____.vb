@@ -94,4 +94,21 @@ Partial Public Class 印刷神算指
         End If
     End Sub
 
+    Private Sub btn自定义版费纸费_Click(sender As Object, e As EventArgs) Handles btn自定义版费纸费.Click
+        For Each c As Control In New Control() {Label7, Label8, Label9, Label10, Label11, Label12, Label20, Label21, Label22, Label23, Label24, txt自定义版费, txt自定义封面, txt自定义内页, txt自定义锁线, txt自定义工艺}
+            c.Visible = True
+        Next
+    End Sub
+
+    Private Sub txt清空_Click(sender As Object, e As EventArgs) Handles txt清空.Click
+        For Each c As Control In Controls
+            If TypeOf c Is TextBox And Not c Is txt注册码 Then c.Text = ""
+            If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = False
+        Next
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        MessageBox.Show(Label25.Text, Button4.Text)
+    End Sub
+
 End Class
