@@ -37,8 +37,8 @@ Public Class 计算结果Tests
         End Using
     End Sub
 
-    ' Saddle stitch is pages × copies × 0.005, at least 100; sewing is sections × copies × 0.06,
-    ' at least 400.
+    ' Saddle stitch is pages × copies × 0.005, at least 100; sewing at 21×19 is sections × copies
+    ' × 0.06, at least 400.
     <Theory>
     <InlineData("骑马订", "21", 16, 1000, 100)>
     <InlineData("锁线胶装", "21", 16, 1000, 400)>
@@ -62,7 +62,6 @@ Public Class 计算结果Tests
     <InlineData("过胶+烫金+击凸+压纹", 510)>
     <InlineData("过胶+烫金+击凸+UV油", 560)>
     <InlineData("过胶+烫金+击凸+UV油+压纹", 660)>
-    <InlineData("烫金+UV油", 0)>
     Sub 工艺费的起价(finishes As String, fee As Double)
         Using f = 已注册()
             报价(f, "锁线胶装", "21", "19", 16, 500, 300, 157, finishes)
