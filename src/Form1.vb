@@ -7,21 +7,20 @@ Partial Public Class 印刷神算指
 
     Function FenMianShuangHao(ByVal a As String)
         Dim shuanghao As String
-        ' The text is compared to numbers directly, so non-numeric text throws here, unlike the
-        ' Val-based checks. Counts above 10000 match no tier and return Nothing.
-        If txt数量.Text <= 3000 Then
+        ' Val reads empty or non-numeric text as 0, and counts above 7000 all take the top tier.
+        If Val(txt数量.Text) <= 3000 Then
             shuanghao = 150
             Return shuanghao
 
-        ElseIf txt数量.Text >= 3001 And txt数量.Text <= 5000 Then
+        ElseIf Val(txt数量.Text) >= 3001 And Val(txt数量.Text) <= 5000 Then
             shuanghao = 200
             Return shuanghao
 
-        ElseIf txt数量.Text >= 5001 And txt数量.Text <= 7000 Then
+        ElseIf Val(txt数量.Text) >= 5001 And Val(txt数量.Text) <= 7000 Then
             shuanghao = 300
             Return shuanghao
 
-        ElseIf txt数量.Text >= 7001 And txt数量.Text <= 10000 Then
+        ElseIf Val(txt数量.Text) >= 7001 Then
             shuanghao = 400
             Return shuanghao
 
@@ -30,19 +29,19 @@ Partial Public Class 印刷神算指
     End Function
     Function NeiYeShuangHao(ByVal a As String)
         Dim shuanghao As String
-        If txt数量.Text <= 3000 Then
+        If Val(txt数量.Text) <= 3000 Then
             shuanghao = 200
             Return shuanghao
 
-        ElseIf txt数量.Text >= 3001 And txt数量.Text <= 5000 Then
+        ElseIf Val(txt数量.Text) >= 3001 And Val(txt数量.Text) <= 5000 Then
             shuanghao = 300
             Return shuanghao
 
-        ElseIf txt数量.Text >= 5001 And txt数量.Text <= 7000 Then
+        ElseIf Val(txt数量.Text) >= 5001 And Val(txt数量.Text) <= 7000 Then
             shuanghao = 450
             Return shuanghao
 
-        ElseIf txt数量.Text >= 7001 And txt数量.Text <= 10000 Then
+        ElseIf Val(txt数量.Text) >= 7001 Then
             shuanghao = 600
             Return shuanghao
 
@@ -50,12 +49,12 @@ Partial Public Class 印刷神算指
 
     End Function
     Private Function MeiTaoBanFei(ByVal a As String)
-        ' A custom fee above zero overrides every tier. Counts below 100 or above 10000 fall
-        ' through and return Nothing.
+        ' A custom fee above zero overrides every tier. Counts up to 1000 take the first tier and
+        ' counts above 5000 the last.
         If Val(txt自定义版费.Text) > 0 Then
             MTBF = Val(txt自定义版费.Text)
             Return MTBF
-        ElseIf Val(txt数量.Text) >= 100 And Val(txt数量.Text) <= 1000 Then
+        ElseIf Val(txt数量.Text) <= 1000 Then
             MTBF = 400
             Return MTBF
         ElseIf Val(txt数量.Text) >= 1001 And Val(txt数量.Text) <= 2000 Then
@@ -67,7 +66,7 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt数量.Text) >= 3001 And Val(txt数量.Text) <= 5000 Then
             MTBF = 500
             Return MTBF
-        ElseIf Val(txt数量.Text) >= 5001 And Val(txt数量.Text) <= 10000 Then
+        ElseIf Val(txt数量.Text) >= 5001 Then
             MTBF = 700
             Return MTBF
         End If
@@ -134,8 +133,8 @@ Partial Public Class 印刷神算指
     End Function
     Public Function FenMianZhiFei285(ByVal a As String, ByVal b As String)
         Dim zhifei As String
-        ' FMZF is a class field. With no custom price and an unlisted weight, it keeps whatever
-        ' the last cover-cost call set.
+        ' FMZF is a class field. With no custom price, an unlisted weight sets it to 0 rather
+        ' than keep whatever the last cover-cost call set.
         If Val(txt自定义封面.Text) > 0 Then
             FMZF = Val(txt自定义封面.Text)
 
@@ -145,6 +144,8 @@ Partial Public Class 印刷神算指
             FMZF = 1.54
         ElseIf Val(txt封面.Text) = 200 Then
             FMZF = 1.14
+        Else
+            FMZF = 0
         End If
         ' Half the copies plus cover spoilage, halved again, times the unit price. At 3000 copies
         ' and 300 g this is (1500+150)/2*1.82 = 1501.5.
@@ -162,6 +163,8 @@ Partial Public Class 印刷神算指
             FMZF = 1.23
         ElseIf Val(txt封面.Text) = 200 Then
             FMZF = 0.92
+        Else
+            FMZF = 0
         End If
         zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * FMZF
         Return zhifei
@@ -178,6 +181,8 @@ Partial Public Class 印刷神算指
             FMZF = 1.54
         ElseIf Val(txt封面.Text) = 200 Then
             FMZF = 1.14
+        Else
+            FMZF = 0
         End If
         ' Divides by 4 instead of 2, so 3000 copies at 300 g gives (1500+150)/4*1.82 = 750.75.
         zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * FMZF
@@ -195,6 +200,8 @@ Partial Public Class 印刷神算指
             FMZF = 1.23
         ElseIf Val(txt封面.Text) = 200 Then
             FMZF = 0.92
+        Else
+            FMZF = 0
         End If
         zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * FMZF
         Return zhifei
@@ -212,14 +219,16 @@ Partial Public Class 印刷神算指
             FMZF = 0.92
         ElseIf Val(txt封面.Text) = 157 Then
             FMZF = 0.78
+        Else
+            FMZF = 0
         End If
         zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * FMZF
         Return zhifei
     End Function
     Public Function NeiYeZhiFei420(ByVal a As String, ByVal b As String)
         Dim zhifei As String
-        ' MZZF is shared across all inner-page methods. An unlisted weight keeps the previous
-        ' price.
+        ' MZZF is shared across all inner-page methods. An unlisted weight sets it to 0 rather
+        ' than keep the previous price.
         If Val(txt自定义内页.Text) > 0 Then
             MZZF = Val(txt自定义内页.Text)
         ElseIf Val(txt内页.Text) = 250 Then
@@ -230,6 +239,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.86
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
+        Else
+            MZZF = 0
         End If
 
         ' Each full 8-page group costs (copies+spoilage)/2 at the unit price.
@@ -253,6 +264,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.75
         ElseIf Val(txt内页.Text) = 157 Then
             MZZF = 0.59
+        Else
+            MZZF = 0
         End If
         ' Unlike the other inner-page methods, there is no halving, so each 12-page group costs
         ' the full (copies+spoilage)*price.
@@ -276,6 +289,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.86
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
+        Else
+            MZZF = 0
         End If
         ' Each 12-page group costs (copies+spoilage)/2. A remainder adds the cover-style run, just
         ' as the 8-page version does.
@@ -299,6 +314,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.7
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.62
+        Else
+            MZZF = 0
         End If
         If (Val(txtP数.Text) - 4) Mod 12 = 0 Then
             zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 12) / 2 * MZZF

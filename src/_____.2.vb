@@ -7,6 +7,7 @@ Partial Public Class 印刷神算指
         ' A positive custom price skips the weight table, so it wins even when the weight is
         ' listed.
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
+        MZZF = 0
         If Val(txt内页.Text) = 250 Then MZZF = 1.23
         If Val(txt内页.Text) = 200 Then MZZF = 0.92
         If Val(txt内页.Text) = 157 Then MZZF = 0.7
@@ -61,6 +62,7 @@ Partial Public Class 印刷神算指
     '----------------小全张内页-----------------------4.15---
     Function XiaoQuanZhangNeiYeZhiFeiDa(ByVal a As String, ByVal b As String)
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
+        MZZF = 0
         If Val(txt内页.Text) = 200 Then MZZF = 0.75
         If Val(txt内页.Text) = 157 Then MZZF = 0.59
 换页:
@@ -110,6 +112,7 @@ Partial Public Class 印刷神算指
     Function XiaoQuanZhangNeiYeZhiFeiXiao(ByVal a As String, ByVal b As String)
         ' This uses the same formulas as XiaoQuanZhangNeiYeZhiFeiDa. Only the listed rates differ.
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
+        MZZF = 0
         If Val(txt内页.Text) = 200 Then MZZF = 0.66
         If Val(txt内页.Text) = 157 Then MZZF = 0.52
 换页:

@@ -18,6 +18,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.86
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
+        Else
+            MZZF = 0
         End If
         ' 12 and 16 pages are the half-sheet and three-quarter-sheet cases with no whole sheet.
         If Val(txtP数.Text) = 12 Then
@@ -60,6 +62,8 @@ Partial Public Class 印刷神算指
             MZZF = 0.86
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
+        Else
+            MZZF = 0
         End If
 
         ' 12 to 24 pages give the same results as the remainder rules below with zero whole

@@ -12,6 +12,10 @@ Partial Public Class 印刷神算指
         If txt自定义版费.Visible Then
             MTBF = txt自定义版费.Text
         End If
+        ' A size or binding that no branch below prices leaves the total and breakdown empty.
+        For Each box As TextBox In {txt总价, txt版费, txt封面纸费, txt内页纸费, txt骑订或锁线费, txt工艺}
+            box.Text = ""
+        Next
         ' And binds tighter than Or, so this reads as (saddle-stitch and 21×28.5) or
         ' (saddle-stitch and 28.5×21). Val reads leading digits and returns 0 for empty text, so a
         ' blank size matches no branch.
@@ -64,14 +68,13 @@ Partial Public Class 印刷神算指
         End If
 
         ' Unit price = total ÷ quantity, e.g. 5000 ÷ 1000 = 5. If no branch above matched, the
-        ' total box still holds its previous text, so that value is divided. A zero or blank
-        ' quantity gives a Double division by 0.
+        ' total box is empty, so the unit price is 0. A zero or blank quantity gives a Double
+        ' division by 0.
         txt单价.Text = Val(txt总价.Text) / Val(txt数量.Text)
 
         ' The breakdown boxes are set in a separate pass that repeats the total's functions one by
-        ' one. Saddle-stitch breakdowns for 21×28.5 and 19×26 appear only when lamination is
-        ' ticked. Boxes for an unmatched case keep their old values.
-        If CBx过胶.Checked And CBx骑马订.Checked And Val(txt宽.Text) = 21 And Val(txt高.Text) = 28.5 Or Val(txt宽.Text) = 28.5 And Val(txt高.Text) = 21 And CBx过胶.Checked And CBx骑马订.Checked Then
+        ' one. Boxes for an unmatched case stay empty.
+        If CBx骑马订.Checked And Val(txt宽.Text) = 21 And Val(txt高.Text) = 28.5 Or Val(txt宽.Text) = 28.5 And Val(txt高.Text) = 21 And CBx骑马订.Checked Then
             txt版费.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text))
             txt封面纸费.Text = Val(DaDuFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
             txt内页纸费.Text = Val(DaDuNeiYeZhiFei(Val(txtP数.Text), Val(txt数量.Text)))
@@ -81,7 +84,7 @@ Partial Public Class 印刷神算指
             ' converted implicitly.
             txt工艺.Text = Val(GongYiFei(txt数量.Text))
 
-        ElseIf CBx过胶.Checked And CBx骑马订.Checked And Val(txt宽.Text) = 19 And Val(txt高.Text) = 26 Or Val(txt宽.Text) = 26 And Val(txt高.Text) = 19 And CBx过胶.Checked And CBx骑马订.Checked Then
+        ElseIf CBx骑马订.Checked And Val(txt宽.Text) = 19 And Val(txt高.Text) = 26 Or Val(txt宽.Text) = 26 And Val(txt高.Text) = 19 And CBx骑马订.Checked Then
             txt版费.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text))
             txt封面纸费.Text = Val(ZhengDuFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
             txt内页纸费.Text = Val(ZhengDuNeiYeZhiFei(Val(txtP数.Text), Val(txt数量.Text)))

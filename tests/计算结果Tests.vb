@@ -15,6 +15,7 @@ Public Class 计算结果Tests
     ' / 2 × price; inner by sheets of 16, 24, 8 or 12 pages after the 4 cover pages.
     <Theory>
     <InlineData("骑马订", "21", "28.5", 36, 1000, 300, 157, "过胶", 2000, 295.75, 1032, 180, 110, 3617.75)>
+    <InlineData("骑马订", "28.5", "21", 36, 1000, 300, 157, "", 2000, 295.75, 1032, 180, 0, 3507.75)>
     <InlineData("骑马订", "26", "19", 28, 2000, 250, 128, "过胶+压纹", 1680, 353.625, 1038.5, 280, 500, 3852.125)>
     <InlineData("骑马订", "21", "19", 20, 2000, 200, 200, "", 1260, 327.75, 983.25, 200, 0, 2771)>
     <InlineData("锁线胶装", "42", "28.5", 40, 3000, 300, 157, "过胶", 4500, 1501.5, 6213.5, 1800, 330, 14345)>
@@ -84,6 +85,8 @@ Public Class 计算结果Tests
     <InlineData(2001, 900)>
     <InlineData(3001, 1000)>
     <InlineData(5001, 1400)>
+    <InlineData(12000, 1400)>
+    <InlineData(50, 800)>
     Sub 版费按数量分档(qty As Integer, plate As Double)
         Using f = 已注册()
             报价(f, "锁线胶装", "21", "19", 16, qty, 300, 157, "")
@@ -118,9 +121,35 @@ Public Class 计算结果Tests
         End Using
     End Sub
 
+    ' Spoilage above 10000 copies stays at the top tier; a blank quantity prices spoilage alone.
+    <Theory>
+    <InlineData("12000", 2912, 10836)>
+    <InlineData("", 68.25, 172)>
+    Sub 损耗按数量(qty As String, coverFee As Double, innerFee As Double)
+        Using f = 已注册()
+            报价(f, "锁线胶装", "21", "28.5", 36, 1000, 300, 157, "")
+            f.txt数量.Text = qty
+            f.btn计算.PerformClick()
+            Assert.Equal(coverFee, CDbl(f.txt封面纸费.Text), 6)
+            Assert.Equal(innerFee, CDbl(f.txt内页纸费.Text), 6)
+        End Using
+    End Sub
+
+    ' A weight with no listed price and no custom price costs nothing, not the last job's price.
+    <Fact>
+    Sub 价目外的克重不沿用上次纸价()
+        Using f = 已注册()
+            报价(f, "锁线胶装", "21", "28.5", 36, 1000, 300, 157, "")
+            报价(f, "锁线胶装", "34", "32", 28, 1000, 180, 128, "")
+            Assert.Equal(0R, CDbl(f.txt封面纸费.Text))
+            Assert.Equal(0R, CDbl(f.txt内页纸费.Text))
+        End Using
+    End Sub
+
     <Fact>
     Sub 不在价目中的尺寸不报价()
         Using f = 已注册()
+            报价(f, "锁线胶装", "21", "28.5", 36, 1000, 300, 157, "")
             报价(f, "锁线胶装", "20", "30", 36, 1000, 300, 157, "过胶")
             Assert.Equal("", f.txt总价.Text)
             Assert.Equal("", f.txt版费.Text)
