@@ -14,48 +14,48 @@ Partial Public Class 印刷神算指
         If Val(txt内页.Text) = 128 Then MZZF = 0.62
 换页:
         If Val(txtP数.Text) = 12 Then
-            Dim RCL As String
+            Dim zhifei As String
             ' The result is held in a String, so the quote comes back as text converted from the
             ' Double.
-            RCL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (RCL)
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
 
         If Val(txtP数.Text) = 16 Then
 
-            Dim RCLXL As String
-            RCLXL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (RCLXL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         ' This is checked before the PanDuan branches. It applies when the pages after the first
         ' four fill whole 16-page sections; for example, 36 pages gives 2 sections.
         If (Val(txtP数.Text) - 4) Mod 16 = 0 Then
-            Dim XL As String
-            XL = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) / 2 * MZZF
-            Return (XL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) / 2 * MZZF
+            Return (zhifei)
         End If
 
         ' If the page count matches no branch, the function falls through and returns Nothing.
         If PanDuan(Val(txtP数.Text)) = 0.5 Then
-            Dim SBS As String
+            Dim zhifei As String
             ' Int keeps only the whole 16-page sections. The 0.5, 0.25 and 0.75 branches then add
             ' the half term, the quarter term, or both.
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.25 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.75 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
     End Function
@@ -69,41 +69,41 @@ Partial Public Class 印刷神算指
         ' This uses the same branches as the standard size, but every term before the rate is
         ' twice the standard one.
         If Val(txtP数.Text) = 12 Then
-            Dim RCL As String
-            RCL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
-            Return (RCL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
+            Return (zhifei)
         End If
 
 
         If Val(txtP数.Text) = 16 Then
 
-            Dim RCLXL As String
-            RCLXL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (RCLXL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         If (Val(txtP数.Text) - 4) Mod 16 = 0 Then
-            Dim XL As String
-            XL = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) * MZZF
-            Return (XL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.5 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.25 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.75 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
     End Function
@@ -117,41 +117,41 @@ Partial Public Class 印刷神算指
         If Val(txt内页.Text) = 157 Then MZZF = 0.52
 换页:
         If Val(txtP数.Text) = 12 Then
-            Dim RCL As String
-            RCL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
-            Return (RCL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
+            Return (zhifei)
         End If
 
 
         If Val(txtP数.Text) = 16 Then
 
-            Dim RCLXL As String
-            RCLXL = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (RCLXL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         If (Val(txtP数.Text) - 4) Mod 16 = 0 Then
-            Dim XL As String
-            XL = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) * MZZF
-            Return (XL)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.5 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int(((Val(txtP数.Text)) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.25 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
         If PanDuan(Val(txtP数.Text)) = 0.75 Then
-            Dim SBS As String
-            SBS = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
-            Return (SBS)
+            Dim zhifei As String
+            zhifei = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
+            Return (zhifei)
         End If
 
     End Function
@@ -171,8 +171,8 @@ Partial Public Class 印刷神算指
     End Function
     '----------------锁线费（订出420时计算-----------------------4.28---
     Function SuoXianFei420(ByVal SX As String, ByVal SL As String)
-        Dim SuoXianFei As String
-        SuoXianFei = 0
+        Dim YZSXF As String
+        YZSXF = 0
         ' A positive custom thread rate replaces the default 0.1. Zero or non-numeric text keeps
         ' the default.
         If Val(txt自定义锁线.Text) > 0 Then MSSXF = Val(txt自定义锁线.Text) : GoTo 锁线计算
@@ -182,22 +182,22 @@ Partial Public Class 印刷神算指
         If (Val(txtP数.Text) - 4) Mod 8 = 0 Then
             ' For example, 36 pages gives 32 / 8 + 1 = 5 groups, so 1000 copies at 0.1 cost 500,
             ' which is above the 400 floor.
-            SuoXianFei = ((Val(txtP数.Text) - 4) / 8 + 1) * MSSXF * Val(txt数量.Text)
-            If SuoXianFei < 400 Then
-                SuoXianFei = 400
-                Return (SuoXianFei)
+            YZSXF = ((Val(txtP数.Text) - 4) / 8 + 1) * MSSXF * Val(txt数量.Text)
+            If YZSXF < 400 Then
+                YZSXF = 400
+                Return (YZSXF)
             Else
-                Return (SuoXianFei)
+                Return (YZSXF)
             End If
         Else
             ' A partial 8-page group counts as a whole one: 40 pages gives Int(36/8) + 2 = 6
             ' groups, so 1000 copies at 0.1 cost 600.
-            SuoXianFei = (Int((Val(txtP数.Text) - 4) / 8) + 2) * (MSSXF) * Val(txt数量.Text)
-            If SuoXianFei < 400 Then
-                SuoXianFei = 400
-                Return (SuoXianFei)
+            YZSXF = (Int((Val(txtP数.Text) - 4) / 8) + 2) * (MSSXF) * Val(txt数量.Text)
+            If YZSXF < 400 Then
+                YZSXF = 400
+                Return (YZSXF)
             Else
-                Return (SuoXianFei)
+                Return (YZSXF)
             End If
         End If
     End Function

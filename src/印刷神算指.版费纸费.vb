@@ -206,7 +206,7 @@ Partial Public Class 印刷神算指
         zhifei = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * FMZF
         Return zhifei
     End Function
-    Public Function XiaoQuanZhengFenMianZhiFei(ByVal a As String, ByVal b As String)
+    Public Function XiaoQuanZhangFenMianZhiFei(ByVal a As String, ByVal b As String)
         Dim zhifei As String
         If Val(txt自定义封面.Text) > 0 Then
             FMZF = Val(txt自定义封面.Text)

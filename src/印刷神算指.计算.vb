@@ -61,10 +61,10 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt宽.Text) = 24 And Val(txt高.Text) = 34 And CBx锁线胶装.Checked Or Val(txt宽.Text) = 34 And Val(txt高.Text) = 24 And CBx锁线胶装.Checked Then
             ' 24×34 and 30.5×23 share the cover and sewing functions. They differ only in the
             ' inner-paper function.
-            txt总价.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text)) + XiaoQuanZhengFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)) + XiaoQuanZhangNeiYeZhiFeiDa(Val(txtP数.Text), Val(txt数量.Text)) + GongYiFei(Val(txt数量.Text)) + SuoXianFeiXiaoQuanZhang(Val(txtP数.Text), Val(txt数量.Text))
+            txt总价.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text)) + XiaoQuanZhangFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)) + XiaoQuanZhangNeiYeZhiFeiDa(Val(txtP数.Text), Val(txt数量.Text)) + GongYiFei(Val(txt数量.Text)) + SuoXianFeiXiaoQuanZhang(Val(txtP数.Text), Val(txt数量.Text))
 
         ElseIf Val(txt宽.Text) = 30.5 And Val(txt高.Text) = 23 And CBx锁线胶装.Checked Or Val(txt宽.Text) = 23 And Val(txt高.Text) = 30.5 And CBx锁线胶装.Checked Then
-            txt总价.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text)) + XiaoQuanZhengFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)) + XiaoQuanZhangNeiYeZhiFeiXiao(Val(txtP数.Text), Val(txt数量.Text)) + GongYiFei(Val(txt数量.Text)) + SuoXianFeiXiaoQuanZhang(Val(txtP数.Text), Val(txt数量.Text))
+            txt总价.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text)) + XiaoQuanZhangFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)) + XiaoQuanZhangNeiYeZhiFeiXiao(Val(txtP数.Text), Val(txt数量.Text)) + GongYiFei(Val(txt数量.Text)) + SuoXianFeiXiaoQuanZhang(Val(txtP数.Text), Val(txt数量.Text))
         End If
 
         ' Unit price = total ÷ quantity, e.g. 5000 ÷ 1000 = 5. If no branch above matched, the
@@ -149,14 +149,14 @@ Partial Public Class 印刷神算指
 
         ElseIf Val(txt高.Text) = 23 And Val(txt宽.Text) = 30.5 And CBx锁线胶装.Checked Or Val(txt高.Text) = 30.5 And Val(txt宽.Text) = 23 And CBx锁线胶装.Checked Then
             txt版费.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text))
-            txt封面纸费.Text = Val(XiaoQuanZhengFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
+            txt封面纸费.Text = Val(XiaoQuanZhangFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
             txt内页纸费.Text = Val(XiaoQuanZhangNeiYeZhiFeiXiao(Val(txtP数.Text), Val(txt数量.Text)))
             txt骑订或锁线费.Text = Val(SuoXianFeiXiaoQuanZhang(Val(txt数量.Text), Val(txtP数.Text)))
             txt工艺.Text = Val(GongYiFei(txt数量.Text))
 
         ElseIf Val(txt高.Text) = 24 And Val(txt宽.Text) = 34 And CBx锁线胶装.Checked Or Val(txt高.Text) = 34 And Val(txt宽.Text) = 24 And CBx锁线胶装.Checked Then
             txt版费.Text = MeiTaoBanFei(Val(txt数量.Text)) * YiGongBanShu(Val(txtP数.Text))
-            txt封面纸费.Text = Val(XiaoQuanZhengFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
+            txt封面纸费.Text = Val(XiaoQuanZhangFenMianZhiFei(Val(txt数量.Text), Val(txt封面.Text)))
             txt内页纸费.Text = Val(XiaoQuanZhangNeiYeZhiFeiDa(Val(txtP数.Text), Val(txt数量.Text)))
             txt骑订或锁线费.Text = Val(SuoXianFeiXiaoQuanZhang(Val(txt数量.Text), Val(txtP数.Text)))
             txt工艺.Text = Val(GongYiFei(txt数量.Text))
