@@ -2,7 +2,6 @@ Imports System
 Imports System.Management
 
 
-Imports System.Runtime.InteropServices
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class 印刷神算指
     Inherits System.Windows.Forms.Form

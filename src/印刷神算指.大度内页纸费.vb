@@ -23,27 +23,27 @@ Partial Public Class 印刷神算指
         End If
         ' 12 and 16 pages are the half-sheet and three-quarter-sheet cases with no whole sheet.
         If Val(txtP数.Text) = 12 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) = 16 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
         End If
 
         ' Whole sheets only: 36 pages at quantity 1000 with spoilage S cost (1000+S)*2/2*MZZF.
         If (Val(txtP数.Text) - 4) Mod 16 = 0 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * ((Val(txtP数.Text) - 4) / 16) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 16) / 2 * MZZF
             Return zhifei
-        ElseIf PanDuan(CStr(Val(txtP数.Text))) = 0.5 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+        ElseIf PanDuan(Val(txtP数.Text)) = 0.5 Then
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
-        ElseIf PanDuan(CStr(Val(txtP数.Text))) = 0.25 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF
+        ElseIf PanDuan(Val(txtP数.Text)) = 0.25 Then
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
             Return zhifei
-        ElseIf PanDuan(CStr(Val(txtP数.Text))) = 0.75 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+        ElseIf PanDuan(Val(txtP数.Text)) = 0.75 Then
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 16) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
         End If
     End Function
@@ -69,54 +69,54 @@ Partial Public Class 印刷神算指
         ' 12 to 24 pages give the same results as the remainder rules below with zero whole
         ' sheets.
         If Val(txtP数.Text) = 12 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 3 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 3 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) = 16 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) = 20 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) = 24 Then
-            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 3 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 3 * MZZF
             Return zhifei
         End If
 
         If (Val(txtP数.Text) - 4) Mod 24 = 0 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * ((Val(txtP数.Text) - 4) / 24) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * ((Val(txtP数.Text) - 4) / 24) / 2 * MZZF
             Return zhifei
         End If
 
         ' 40 pages leave 36, which is one whole sheet with 12 pages over, so the half term
         ' applies.
         If Val(txtP数.Text) - 4 - Int((Val(txtP数.Text) - 4) / 24) * 24 = 4 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) - 4 - Int((Val(txtP数.Text) - 4) / 24) * 24 = 8 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 3 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 3 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) - 4 - Int((Val(txtP数.Text) - 4) / 24) * 24 = 12 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) - 4 - Int((Val(txtP数.Text) - 4) / 24) * 24 = 16 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 4 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 4 * MZZF
             Return zhifei
         End If
 
         If Val(txtP数.Text) - 4 - Int((Val(txtP数.Text) - 4) / 24) * 24 = 20 Then
-            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(CStr(Val(txt数量.Text)))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(CStr(Val(txt数量.Text)))) / 3 * MZZF
+            Dim zhifei As String = (Val(txt数量.Text) + NeiYeShuangHao(Val(txt数量.Text))) * Int((Val(txtP数.Text) - 4) / 24) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 2 * MZZF + (Val(txt数量.Text) / 2 + FenMianShuangHao(Val(txt数量.Text))) / 3 * MZZF
             Return zhifei
         End If
     End Function

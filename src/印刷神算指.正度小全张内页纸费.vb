@@ -1,4 +1,3 @@
-Imports System.Management
 Partial Public Class 印刷神算指
     Inherits System.Windows.Forms.Form
 
