@@ -13,9 +13,9 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt内页.Text) = 250 Then
             MZZF = 1.54
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 1.14
+            MZZF = 大度200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.86
+            MZZF = 大度157克
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
         Else
@@ -57,9 +57,9 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt内页.Text) = 250 Then
             MZZF = 1.54
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 1.14
+            MZZF = 大度200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.86
+            MZZF = 大度157克
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
         Else

@@ -8,8 +8,8 @@ Partial Public Class 印刷神算指
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
         MZZF = 0
         If Val(txt内页.Text) = 250 Then MZZF = 1.23
-        If Val(txt内页.Text) = 200 Then MZZF = 0.92
-        If Val(txt内页.Text) = 157 Then MZZF = 0.7
+        If Val(txt内页.Text) = 200 Then MZZF = 正度200克
+        If Val(txt内页.Text) = 157 Then MZZF = 正度157克
         If Val(txt内页.Text) = 128 Then MZZF = 0.62
 换页:
         If Val(txtP数.Text) = 12 Then
@@ -62,8 +62,8 @@ Partial Public Class 印刷神算指
     Function XiaoQuanZhangNeiYeZhiFeiDa(ByVal a As String, ByVal b As String)
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
         MZZF = 0
-        If Val(txt内页.Text) = 200 Then MZZF = 0.75
-        If Val(txt内页.Text) = 157 Then MZZF = 0.59
+        If Val(txt内页.Text) = 200 Then MZZF = 小全张大200克
+        If Val(txt内页.Text) = 157 Then MZZF = 小全张大157克
 换页:
         ' This uses the same branches as the standard size, but every term before the rate is
         ' twice the standard one.
@@ -112,8 +112,8 @@ Partial Public Class 印刷神算指
         ' This uses the same formulas as XiaoQuanZhangNeiYeZhiFeiDa. Only the listed rates differ.
         If Val(txt自定义内页.Text) > 0 Then MZZF = Val(txt自定义内页.Text) : GoTo 换页
         MZZF = 0
-        If Val(txt内页.Text) = 200 Then MZZF = 0.66
-        If Val(txt内页.Text) = 157 Then MZZF = 0.52
+        If Val(txt内页.Text) = 200 Then MZZF = 小全张小200克
+        If Val(txt内页.Text) = 157 Then MZZF = 小全张小157克
 换页:
         If Val(txtP数.Text) = 12 Then
             Dim zhifei As String
@@ -159,7 +159,7 @@ Partial Public Class 印刷神算指
         Dim Qima As String
         ' For example, 32 pages × 1000 copies × 0.005 = 160. 16 pages × 1000 copies gives 80,
         ' which is raised to the 100 floor.
-        Qima = Val(txtP数.Text) * 0.005 * Val(txt数量.Text)
+        Qima = Val(txtP数.Text) * 骑马钉 * Val(txt数量.Text)
         If Qima < 100 Then
             Qima = 100
             Return Qima

@@ -139,11 +139,11 @@ Partial Public Class 印刷神算指
             FMZF = Val(txt自定义封面.Text)
 
         ElseIf Val(txt封面.Text) = 300 Then
-            FMZF = 1.82
+            FMZF = 大度300克
         ElseIf Val(txt封面.Text) = 250 Then
             FMZF = 1.54
         ElseIf Val(txt封面.Text) = 200 Then
-            FMZF = 1.14
+            FMZF = 大度200克
         Else
             FMZF = 0
         End If
@@ -158,11 +158,11 @@ Partial Public Class 印刷神算指
             FMZF = Val(txt自定义封面.Text)
 
         ElseIf Val(txt封面.Text) = 300 Then
-            FMZF = 1.48
+            FMZF = 正度300克
         ElseIf Val(txt封面.Text) = 250 Then
             FMZF = 1.23
         ElseIf Val(txt封面.Text) = 200 Then
-            FMZF = 0.92
+            FMZF = 正度200克
         Else
             FMZF = 0
         End If
@@ -175,12 +175,12 @@ Partial Public Class 印刷神算指
             FMZF = Val(txt自定义封面.Text)
 
         ElseIf Val(txt封面.Text) = 300 Then
-            FMZF = 1.82
+            FMZF = 大度300克
 
         ElseIf Val(txt封面.Text) = 250 Then
             FMZF = 1.54
         ElseIf Val(txt封面.Text) = 200 Then
-            FMZF = 1.14
+            FMZF = 大度200克
         Else
             FMZF = 0
         End If
@@ -194,12 +194,12 @@ Partial Public Class 印刷神算指
             FMZF = Val(txt自定义封面.Text)
 
         ElseIf Val(txt封面.Text) = 300 Then
-            FMZF = 1.48
+            FMZF = 正度300克
 
         ElseIf Val(txt封面.Text) = 250 Then
             FMZF = 1.23
         ElseIf Val(txt封面.Text) = 200 Then
-            FMZF = 0.92
+            FMZF = 正度200克
         Else
             FMZF = 0
         End If
@@ -234,9 +234,9 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt内页.Text) = 250 Then
             MZZF = 1.54
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 1.14
+            MZZF = 大度200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.86
+            MZZF = 大度157克
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
         Else
@@ -261,9 +261,9 @@ Partial Public Class 印刷神算指
         If Val(txt自定义内页.Text) > 0 Then
             MZZF = Val(txt自定义内页.Text)
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 0.75
+            MZZF = 小全张大200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.59
+            MZZF = 小全张大157克
         Else
             MZZF = 0
         End If
@@ -284,9 +284,9 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt内页.Text) = 250 Then
             MZZF = 1.54
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 1.14
+            MZZF = 大度200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.86
+            MZZF = 大度157克
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.76
         Else
@@ -309,9 +309,9 @@ Partial Public Class 印刷神算指
         ElseIf Val(txt内页.Text) = 250 Then
             MZZF = 1.23
         ElseIf Val(txt内页.Text) = 200 Then
-            MZZF = 0.92
+            MZZF = 正度200克
         ElseIf Val(txt内页.Text) = 157 Then
-            MZZF = 0.7
+            MZZF = 正度157克
         ElseIf Val(txt内页.Text) = 128 Then
             MZZF = 0.62
         Else

@@ -13,7 +13,7 @@ Partial Public Class 印刷神算指
         If Val(txt自定义锁线.Text) > 0 Then
             MSSXF = Val(txt自定义锁线.Text)
         Else
-            MSSXF = 0.06
+            MSSXF = 锁线胶装
         End If
         If (Val(txtP数.Text) - 4) Mod 12 = 0 Then
             YZSXF = ((Val(txtP数.Text) - 4) / 12 + 1) * MSSXF * Val(txt数量.Text)
@@ -41,7 +41,7 @@ Partial Public Class 印刷神算指
         If Val(txt自定义锁线.Text) > 0 Then
             MSSXF = Val(txt自定义锁线.Text)
         Else
-            MSSXF = 0.06
+            MSSXF = 锁线胶装
         End If
         ' This follows the 12-page rule but uses 16-page sections. For 36 pages, 32/16 + 1 gives 3
         ' sections.
@@ -68,7 +68,7 @@ Partial Public Class 印刷神算指
         If Val(txt自定义锁线.Text) > 0 Then
             MSSXF = Val(txt自定义锁线.Text)
         Else
-            MSSXF = 0.06
+            MSSXF = 锁线胶装
         End If
         If (Val(txtP数.Text) - 4) Mod 12 = 0 Then
             YZSXF = ((Val(txtP数.Text) - 4) / 12 + 1) * MSSXF * Val(txt数量.Text)
