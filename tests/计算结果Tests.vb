@@ -1,5 +1,5 @@
 ' Expected figures are worked by hand from the pricing rules. Spoilage sheets by quantity:
-' cover 150 up to 3000 copies, 200 to 5000, 300 to 7000, 400 to 10000; inner 200, 300, 450, 600.
+' cover 150 up to 3000 copies, 200 to 5000, 300 to 7000, 400 above; inner 200, 300, 450, 600.
 Public Class 计算结果Tests
 
     <Fact>
